@@ -10,7 +10,6 @@ Public Class EMR_Appointments
 
     Protected ReadOnly Property ApplicationInstance() As ASP.global_asax
         Get
-            ' Throws InvalidCastException if the application instance is not ASP.global_asax.
             Return CType(Context.ApplicationInstance, ASP.global_asax)
         End Get
     End Property
