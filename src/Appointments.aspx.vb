@@ -17,11 +17,8 @@ Public Class EMR_Appointments
 
     Protected Sub Page_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
 
-        ' Session is checked only on the initial request; postbacks skip the check.
-        If Not IsPostBack Then
-            Dim Gf As New GenFunction
-            Gf.CheckSession()
-        End If
+        Dim Gf As New GenFunction
+        Gf.CheckSession()
 
     End Sub
 End Class

@@ -15,10 +15,12 @@ Public Class AppointmentsTests
         Assert.Contains("Today: " & Date.Today.ToString("dd/MM/yyyy"), Html)
     End Function
 
-    <Fact>
-    Public Async Function RequestWithoutSessionIsSentToSignIn() As Task
+    <Theory>
+    <InlineData(False)>
+    <InlineData(True)>
+    Public Async Function RequestWithoutSessionIsSentToSignIn(ByVal postback As Boolean) As Task
         Dim Client As New HttpClient(New HttpClientHandler With {.AllowAutoRedirect = False})
-        Dim Response = Await Client.GetAsync(Site & Page)
+        Dim Response = Await If(postback, Client.PostAsync(Site & Page, New StringContent("__EVENTTARGET=&__EVENTARGUMENT=", Nothing, "application/x-www-form-urlencoded")), Client.GetAsync(Site & Page))
         Assert.Equal(HttpStatusCode.Found, Response.StatusCode)
         Assert.Equal("/Login.aspx?ReturnUrl=%2fEMR%2fAppointments.aspx%3fCallFrom%3dO%2527PD%26Ptno%3dP1%26docode%3dD9%26RVisitDate%3d01%2f12%2f2026", Response.Headers.Location.OriginalString)
     End Function
