@@ -15,11 +15,12 @@ Module Program
             Dim size = CInt(sizes(i).Groups(1).Value)
             Dim piece = pieces(i)
             Dim at = piece.LastIndexOf(vbLf) + 1
-            If at = 0 OrElse Encoding.UTF8.GetByteCount(piece) > size Then
+            Dim pad = size - Encoding.UTF8.GetByteCount(piece)
+            If at = 0 OrElse pad < 0 Then
                 Console.Error.WriteLine($"{args(1)}: piece {i + 1} is over its {size} bytes or has no line break")
                 Return 1
             End If
-            data.Append(piece.Insert(at, New String(" "c, size - Encoding.UTF8.GetByteCount(piece))))
+            data.Append(piece.Insert(at, New String(" "c, pad)))
         Next
         Using res As New BinaryWriter(File.Create(args(2)))
             WriteEntry(res, 0, 0, {})
